@@ -60,9 +60,9 @@ Public Class INS_InsHomeMaster
             LoadMenu()
             LoadTopMenu()
         Else
-            GenFn.RunScript(Me, "Datepick();", True)
+            RunScript("Datepick();", True)
         End If
-        GenFn.RunScript(Me, "ShowSummary();", True)
+        RunScript("ShowSummary();", True)
     End Sub
 
     Private Sub LoadHospital()
@@ -268,9 +268,9 @@ Public Class INS_InsHomeMaster
                 mURL = mURL + "&Submenuid=" & dRow("MenuGroupId")
                 mURL = mURL + "&Module=" & dRow("Module")
 
-                ' The match is case-insensitive but needs "exturl" after the first character; a
-                ' URL starting with it gets no ExtUrl class.
-                strbHtml.AppendLine("<div id='" & dRow("MenuId") & "' data-url='" & mURL & "' class='SMenu " & IIf(mURL.ToLower.IndexOf("exturl") > 0, "ExtUrl", "") & "'>" & dRow("MenuName") & "</div>")
+                ' The match is case-insensitive and finds "exturl" anywhere in the URL, at its start
+                ' too.
+                strbHtml.AppendLine("<div id='" & dRow("MenuId") & "' data-url='" & mURL & "' class='SMenu " & IIf(mURL.ToLower.IndexOf("exturl") > -1, "ExtUrl", "") & "'>" & dRow("MenuName") & "</div>")
 
                 ' Flagged rows also become toolbar buttons with the same URL and id as their side
                 ' menu entry.

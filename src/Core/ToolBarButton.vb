@@ -1,0 +1,9 @@
+Namespace Cylaza.Mediware.CAS.Core
+    ''' <summary>One button of the ToolBar user control.</summary>
+    Public Class ToolBarButton
+        Public Property ButtonCaption As String
+        Public Property ButtonUrl As String
+        Public Property ButtonId As String
+        Public Property ButtonTooltip As String
+    End Class
+End Namespace
