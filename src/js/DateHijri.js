@@ -1,0 +1,1 @@
+// Hijri dates: no Insurance screen here calls anything of this file yet.
