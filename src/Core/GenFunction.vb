@@ -8,11 +8,15 @@ Namespace Cylaza.Mediware.CAS.Core
     Public Class GenFunction
         ''' <summary>Sends a request whose session has no signed-in user to the sign-in page.</summary>
         Public Sub CheckSession()
-            Dim context As HttpContext = HttpContext.Current
-            If Len(context.Session("UserCode")) <= 0 Then
-                context.Response.Redirect(SignInUrl())
+            If Not IsSignedIn() Then
+                HttpContext.Current.Response.Redirect(SignInUrl())
             End If
         End Sub
+
+        ''' <summary>Whether the current request's session has a signed-in user (Session("UserCode")).</summary>
+        Public Shared Function IsSignedIn() As Boolean
+            Return Len(HttpContext.Current.Session("UserCode")) > 0
+        End Function
 
         ''' <summary>The sign-in page of the hospital system (appSettings SignInUrl), as an absolute path.</summary>
         Public Shared Function SignInUrl() As String

@@ -21,6 +21,6 @@ Public Class Service
     ''' <summary>The Alerts control's ping: whether the session still has a signed-in user.</summary>
     <WebMethod(EnableSession:=True)>
     Public Function IsUserSignedIn() As Boolean
-        Return Len(Session("UserCode")) > 0
+        Return GenFunction.IsSignedIn()
     End Function
 End Class
