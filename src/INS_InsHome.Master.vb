@@ -408,6 +408,7 @@ Public Class INS_InsHomeMaster
                     End If
                     icounter = icounter + 1
                 Next
+                strbHtml.AppendLine("</ul>")
                 DivTopMenu.InnerHtml = strbHtml.ToString
             End If
         Catch ex As Exception

@@ -286,7 +286,7 @@ Public Class insurance_inshome_master
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "ModuleName")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "margin:0px")
         Dim parser As IParserAccessor = ctrl
-        parser.AddParsedSubObject(New LiteralControl("Insurance DesInsurance Desk"))
+        parser.AddParsedSubObject(New LiteralControl("Insurance Desk"))
         Return ctrl
     End Function
 

@@ -26,13 +26,15 @@ Public Class MasterPageTests
     Public Sub HeaderJoinsTheSettingsAddressOrShowsTheCentralHospitalsMultiHospital()
         Assert.Contains(">12 Main Street, North District, Springfield</h2>", GetHome("U1"))
         Try
-            Execute("UPDATE hospital_settings SET central_hospital = true; UPDATE multi_hospital SET mhc_add4 = '' WHERE mh_code = 'MH01'")
+            Execute("UPDATE hospital_settings SET central_hospital = true; UPDATE multi_hospital SET mhc_add4 = '' WHERE mh_code = 'MH01'; UPDATE modules SET modl_name = NULL")
             Dim page = GetHome("U1")
             Assert.Contains(">City Care Main Campus</h1>", page)
+            ' Without a module name the title keeps its markup text.
+            Assert.Contains(">Insurance Desk</h1>", page)
             ' The empty last part leaves a separator that the header trims away.
             Assert.Contains(">12 Main Street, North District, Springfield</h2>", page)
         Finally
-            Execute("UPDATE hospital_settings SET central_hospital = false; UPDATE multi_hospital SET mhc_add4 = NULL WHERE mh_code = 'MH01'")
+            Execute("UPDATE hospital_settings SET central_hospital = false; UPDATE multi_hospital SET mhc_add4 = NULL WHERE mh_code = 'MH01'; UPDATE modules SET modl_name = 'Insurance Desk'")
         End Try
     End Sub
 
@@ -64,7 +66,9 @@ Public Class MasterPageTests
         Finally
             Execute("DELETE FROM user_menu_rights WHERE menu_id IN (90, 10); DELETE FROM menu WHERE menu_id IN (90, 10)")
         End Try
-        Assert.Contains("class='SelectedMenu'  id='mnuDashboard' data-index='0'>Dashboard", GetHome("U1"))
+        Dim restored = GetHome("U1")
+        Assert.Contains("class='SelectedMenu'  id='mnuDashboard' data-index='0'>Dashboard", restored)
+        Assert.Matches("data-index='8'>Reimbursement</a></li>\s*</ul>\s*</div>", restored)
 
         Dim noRights = GetHome("U3")
         Assert.Contains("There is no menu available for you. You have no rights !", noRights)
