@@ -10,6 +10,8 @@ service postgresql start >/dev/null
 until su postgres -c "pg_isready -q"; do sleep 1; done
 if ! su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'insurance'\"" | grep -q 1; then
     su postgres -c "psql -qc \"CREATE ROLE insurance LOGIN PASSWORD 'insurance'\""
+fi
+if ! su postgres -c "psql -tAc \"SELECT 1 FROM pg_database WHERE datname = 'insurance'\"" | grep -q 1; then
     su postgres -c "createdb -O insurance insurance"
     PGPASSWORD=insurance psql -q -h 127.0.0.1 -U insurance -d insurance -v ON_ERROR_STOP=1 -f db/schema.sql
 fi
