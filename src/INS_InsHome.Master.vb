@@ -46,8 +46,6 @@ Public Class INS_InsHomeMaster
     Protected Sub Page_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Dim GenFn As New GenFunction
         GenFn.CheckSession()
-        If Len(Session("UserCode")) <= 0 Then
-        End If
         If Not Page.IsPostBack Then
             If hdnDocCode.Value.Trim().Length = 0 Then
                 hdnDocCode.Value = Session("DoCode")
@@ -111,15 +109,11 @@ Public Class INS_InsHomeMaster
 
 
     Private Sub FillHospitalInfo()
-        Dim DocBll As New DoctorBLL
-        Dim DocDto As New DoctorDto
         Dim dt As DataTable
         Dim Hobll As New HospitalBLL
         Dim HoDto As New HospitalDto
         Dim objMHosptl As New MultiHospitalBLL
         Dim objmenu As MenuBLL
-        Dim objMultiHosp As New SpecialityBLL
-        Dim objMultiHosptldto As New SpecialityDto
         Dim objCriteria As Criteria = New Criteria
         ' The first hospital record under empty criteria supplies the settings; an empty result
         ' throws here, and this method has no handler of its own.
@@ -231,7 +225,6 @@ Public Class INS_InsHomeMaster
             End If
 
             Dim mGrpId As Integer
-            Dim mGrpCount As Integer = 0
             ' Groups are built from consecutive rows, so rows must come ordered by MenuGroupId or
             ' a group is opened again. Group ids must be positive: mGrpId starts at 0, so a first
             ' row in group 0 opens no group wrapper.
