@@ -65,7 +65,7 @@ Public Class INS_InsHomeMaster
 
     Private Sub LoadHospital()
         Dim objHosBLL As New HospitalBLL
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim mAddress As String = ""
         Try
             dt = objHosBLL.GetMultiHospital(Session("UserCode"), "")
@@ -111,7 +111,7 @@ Public Class INS_InsHomeMaster
     Private Sub FillHospitalInfo()
         Dim dt As DataTable
         Dim Hobll As New HospitalBLL
-        Dim HoDto As New HospitalDto
+        Dim HoDto As HospitalDto
         Dim objMHosptl As New MultiHospitalBLL
         Dim objmenu As MenuBLL
         Dim objCriteria As Criteria = New Criteria
@@ -210,7 +210,7 @@ Public Class INS_InsHomeMaster
 
     Private Function LoadMenu() As Boolean
         Dim objMenu As New MenuBLL
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim strbHtml As New StringBuilder
         Dim mURL As String = ""
 
@@ -317,7 +317,7 @@ Public Class INS_InsHomeMaster
 
     Private Sub LoadTopMenu()
         Dim objMenu As New MenuBLL
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim strbHtml As New StringBuilder
         Dim mURL As String = ""
 
