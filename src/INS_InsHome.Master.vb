@@ -214,7 +214,7 @@ Public Class INS_InsHomeMaster
         Dim strbHtml As New StringBuilder
         Dim mURL As String = ""
 
-        Dim miListButtonDt As New List(Of ToolBarButton)
+        Dim mToolButtonList As New List(Of ToolBarButton)
         Try
 
             dt = objMenu.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "IN", "E,R", "MM")
@@ -273,7 +273,7 @@ Public Class INS_InsHomeMaster
                     objTlb.ButtonUrl = mURL
                     objTlb.ButtonId = dRow("MenuId")
                     objTlb.ButtonTooltip = dRow("MenuName")
-                    miListButtonDt.Add(objTlb)
+                    mToolButtonList.Add(objTlb)
                 End If
 
                 mGrpId = dRow("MenuGroupId")
@@ -293,7 +293,7 @@ Public Class INS_InsHomeMaster
 
             ' The toolbar list is assigned even when empty, so an earlier run's buttons are
             ' replaced.
-            ToolBar1.ToolButtonList = miListButtonDt
+            ToolBar1.ToolButtonList = mToolButtonList
 
             Return True
         Catch ex As Exception
