@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports Xunit
 
-''' <summary>The master page's jobs, asked for through HTTP as a signed-in user asks.</summary>
+''' <summary>What the master page does, asked for through HTTP as a signed-in user asks.</summary>
 Public Class MasterPageTests
     <Fact>
     Public Sub OneHospitalIsSetAndShownAndSeveralAreOfferedInTheSelector()
